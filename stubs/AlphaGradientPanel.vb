@@ -3,7 +3,7 @@
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 
-Namespace BlueActivity.Controls
+Namespace Global.BlueActivity.Controls
 
     <Flags()> _
     Public Enum Corner

@@ -1,6 +1,6 @@
 ' Stand-in for the Flash player ActiveX control (AxShockwaveFlashObjects), which is not rebuilt:
 ' a plain control that keeps the movie's path and the control's state and plays nothing.
-Namespace AxShockwaveFlashObjects
+Namespace Global.AxShockwaveFlashObjects
 
     Public Class AxShockwaveFlash
         Inherits Control

@@ -3,7 +3,7 @@
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
 
-Namespace EnhancedGlassButton
+Namespace Global.EnhancedGlassButton
 
     Public Class GlassButton
         Inherits Button
