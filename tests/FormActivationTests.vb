@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.NetworkInformation
 
 ' The activation window as the program creates it, on the shipped database, its message boxes answered by a timer.
 Public Class FormActivationTests
@@ -103,6 +105,32 @@ Public Class FormActivationTests
 
         Assert.Empty(messageBoxes)
         Assert.Equal("1234", form.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ActivateShowsTheRequestCodeOfThisMachine()
+        form.btnActive.PerformClick()
+
+        Assert.Empty(messageBoxes)
+        Assert.Same(form.Panel3, FrontPanel())
+        Dim fields As String() = RijndaelSimple.Decrypt(form.TxtEncrypt.Text, passPhrase, saltValue, hashAlgorithm, passwordIterations, initVector, keySize).Split("|"c)
+        Assert.Equal(6, fields.Length)
+        Assert.DoesNotContain("", fields.Take(5))
+        Assert.Contains(fields(1), NetworkInterface.GetAllNetworkInterfaces().Where(Function(adapter) adapter.OperationalStatus = OperationalStatus.Up).Select(Function(adapter) adapter.GetPhysicalAddress().ToString()))
+        Assert.Equal(Dns.GetHostName(), fields(4))
+        Assert.Equal(".Perception_Mapping", fields(5))
+    End Sub
+
+    <Fact>
+    Public Sub CopyPutsTheRequestCodeOnTheClipboardAndBackReturns()
+        form.btnActive.PerformClick()
+        Clipboard.Clear()
+
+        form.btnCopy.PerformClick()
+        Assert.Equal(form.TxtEncrypt.Text, Clipboard.GetText())
+
+        form.btnBack.PerformClick()
+        Assert.Same(form.Panel2, FrontPanel())
     End Sub
 
     <Fact>
