@@ -134,6 +134,27 @@ Public Class FormActivationTests
     End Sub
 
     <Fact>
+    Public Sub HelpHasTheDocumentBesideTheProgramOpened()
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim viewer As String = Path.Combine(folder, "viewer")
+        Dim received As String = Path.Combine(folder, "received")
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & received & """" & vbLf)
+        Process.Start("chmod", "+x """ & viewer & """").WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+
+        form.btnHelp.PerformClick()
+
+        Dim deadline As Date = Now.AddSeconds(10)
+        Do Until (File.Exists(received) AndAlso New FileInfo(received).Length > 0) OrElse Now > deadline
+            Threading.Thread.Sleep(50)
+        Loop
+        Assert.Empty(messageBoxes)
+        Dim document As String = File.ReadAllText(received).Replace("\", "/")
+        Assert.StartsWith(Path.GetDirectoryName(GetType(FormActivation).Assembly.Location), document)
+        Assert.True(File.Exists(document), document)
+    End Sub
+
+    <Fact>
     Public Sub CancelAnsweredNoKeepsTheWindow()
         answer = "No"
 
