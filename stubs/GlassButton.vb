@@ -31,12 +31,14 @@ Namespace Global.EnhancedGlassButton
             MyBase.OnMouseLeave(e)
         End Sub
 
+        Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
+            Region = New Region(RoundedRectangle(New Rectangle(0, 0, Width, Height), CornerRadius))
+            MyBase.OnSizeChanged(e)
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim g As Graphics = e.Graphics
             g.SmoothingMode = SmoothingMode.AntiAlias
-            Dim parentColor As Color = If(Parent IsNot Nothing, Parent.BackColor, SystemColors.Control)
-            If parentColor.A < 255 Then parentColor = SystemColors.Control
-            g.Clear(parentColor)
             Dim bounds As New Rectangle(0, 0, Width - 1, Height - 1)
             If bounds.Width < 2 OrElse bounds.Height < 2 Then Return
             Using body As GraphicsPath = RoundedRectangle(bounds, CornerRadius)
