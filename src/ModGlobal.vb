@@ -30,26 +30,20 @@ Module ModGlobal
     Public LoadCheck As Boolean
 
     Public Sub getSerialKey()
-        HddNo = ""
-        Dim searcher As New ManagementObjectSearcher("SELECT SerialNumber FROM Win32_PhysicalMedia")
-        For Each disk As ManagementObject In searcher.Get()
-            If disk("SerialNumber") IsNot Nothing Then
-                HddNo = disk("SerialNumber").ToString().Trim()
-                Exit For
-            End If
-        Next
+        HddNo = FirstValue("SELECT SerialNumber FROM Win32_PhysicalMedia", "SerialNumber")
     End Sub
 
     Public Sub getProcessorNo()
-        ProcNo = ""
-        Dim searcher As New ManagementObjectSearcher("SELECT ProcessorId FROM Win32_Processor")
-        For Each processor As ManagementObject In searcher.Get()
-            If processor("ProcessorId") IsNot Nothing Then
-                ProcNo = processor("ProcessorId").ToString().Trim()
-                Exit For
-            End If
-        Next
+        ProcNo = FirstValue("SELECT ProcessorId FROM Win32_Processor", "ProcessorId")
     End Sub
+
+    ' The first value of the property that the WMI query answers, or "" when it answers none.
+    Private Function FirstValue(ByVal query As String, ByVal propertyName As String) As String
+        For Each item As ManagementObject In New ManagementObjectSearcher(query).Get()
+            If item(propertyName) IsNot Nothing Then Return item(propertyName).ToString().Trim()
+        Next
+        Return ""
+    End Function
 
     Public Sub getMACAdd()
         MacAdd = ""
