@@ -59,7 +59,8 @@ Namespace Global.System.Management
             If Not Directory.Exists("/sys/block") Then Return ""
             For Each disk As String In Directory.GetDirectories("/sys/block").OrderBy(Function(name) name, StringComparer.Ordinal)
                 For Each serialFile As String In {Path.Combine(disk, "serial"), Path.Combine(disk, "device", "serial")}
-                    If File.Exists(serialFile) AndAlso File.ReadAllText(serialFile).Trim() <> "" Then Return File.ReadAllText(serialFile).Trim()
+                    Dim serial As String = If(File.Exists(serialFile), File.ReadAllText(serialFile).Trim(), "")
+                    If serial <> "" Then Return serial
                 Next
             Next
             Return ""

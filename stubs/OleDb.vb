@@ -84,11 +84,9 @@ Namespace Global.System.Data.OleDb
             Dim row As DataRow = Connection.Data.Tables(m.Groups(1).Value).NewRow()
             Dim columns As String() = m.Groups(2).Value.Split(","c)
             Dim values As String() = m.Groups(3).Value.Split(","c)
-            Dim parameter As Integer = 0
             For i As Integer = 0 To columns.Length - 1
                 If values(i).Trim() <> "?" Then Throw New InvalidOperationException("Only ? values are supported: " & CommandText)
-                row(columns(i).Trim()) = Parameters(parameter)
-                parameter += 1
+                row(columns(i).Trim()) = Parameters(i)
             Next
             row.Table.Rows.Add(row)
             Return 1
