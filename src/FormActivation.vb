@@ -1,7 +1,5 @@
 Imports System.Security.Cryptography
 Imports System.Management
-Imports System.Delegate
-Imports System.Object
 Imports System.Data
 Imports System.Data.OleDb
 Public Class FormActivation
